@@ -220,6 +220,7 @@ Public Class frmHaupt
 
     Private Sub ShowEANSearchTab()
         TCMain.SelectedTab = TPEANSuche
+        ActiveControl = UceanSuche
     End Sub
 
     Private Sub ShowStockTakingTab()

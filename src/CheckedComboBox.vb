@@ -1,0 +1,6 @@
+Public Class CheckedComboBox
+    Inherits CheckedListBox
+
+    Public Sub Clear()
+    End Sub
+End Class

@@ -1,0 +1,21 @@
+Option Strict On
+Option Explicit On
+
+Namespace My.Resources
+    '''<summary>
+    '''  Zugriff auf die Ressourcen des Programms (Sound1 bis Sound14), nach Namen über den ResourceManager.
+    '''</summary>
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()>
+    Friend Module Resources
+        Private resourceMan As Global.System.Resources.ResourceManager
+
+        Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(resourceMan, Nothing) Then
+                    resourceMan = New Global.System.Resources.ResourceManager("MaT.Resources", GetType(Resources).Assembly)
+                End If
+                Return resourceMan
+            End Get
+        End Property
+    End Module
+End Namespace

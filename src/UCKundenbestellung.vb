@@ -1,0 +1,3 @@
+Public Class UCKundenbestellung
+    Public Property _BSFilteredBySupplierIsActivated As Boolean
+End Class

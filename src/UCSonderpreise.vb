@@ -1,0 +1,2 @@
+Public Class UCSonderpreise
+End Class
