@@ -5,7 +5,7 @@
 Imports System.IO
 Imports System.Security.Cryptography
 
-Module Programm
+Public Module Programm
     Function Main(Args As String()) As Integer
         If Args.Length <> 3 Then
             Console.Error.WriteLine("Aufruf: Datenexport.exe <Klartextdatei> <Zieldatei> <Passwort>")
