@@ -23,9 +23,10 @@ Public Class UCEinstellungen
 #Enable Warning CA2000 ' Objekte verwerfen, bevor der Gültigkeitsbereich verloren geht
             If folderdialog.ShowDialog = DialogResult.OK Then
                 Dim di As New IO.DirectoryInfo(folderdialog.SelectedPath)
-                ' The bound text box shows the new path at once; Cancel leaves the old path
-                ' unchanged.
+                ' The bound text box shows the new path at once (Mono needs ReadValue for it);
+                ' Cancel leaves the old path unchanged.
                 My.Settings.xmlPfad = (di.FullName)
+                TBxmlPfad.DataBindings("Text").ReadValue()
             End If
         End Using
     End Sub

@@ -66,6 +66,19 @@ Public Class Testhilfe
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Gibt Ziffern und Enter wie ein Barcodescanner an ProcessCmdKey des Steuerelements.</summary>
+    Public Shared Sub Scanne(Ziel As Control, Code As String)
+        Dim Tastendruck = GetType(Control).GetMethod("ProcessCmdKey", BindingFlags.Instance Or BindingFlags.NonPublic)
+        For Each Taste In Code.Select(Function(c) Keys.D0 + CInt(Val(c))).Concat({Keys.Enter})
+            Tastendruck.Invoke(Ziel, {New Message(), Taste})
+        Next
+    End Sub
+
+    ''' <summary>Löst ein geschütztes On...-Ereignis eines Steuerelements aus, z. B. OnCellClick.</summary>
+    Public Shared Sub Loese(Ziel As Control, Ereignis As String, Argumente As EventArgs)
+        Ziel.GetType().GetMethod(Ereignis, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {Argumente.GetType()}, Nothing).Invoke(Ziel, {Argumente})
+    End Sub
+
     Private Sub Beantworter_Tick(sender As Object, e As EventArgs) Handles Beantworter.Tick
         For Each Fenster In Application.OpenForms.Cast(Of Form).ToList()
             If TypeOf Fenster Is frmHaupt OrElse Not Fenster.Visible Then Continue For
@@ -81,18 +94,19 @@ Public Class Testhilfe
     End Sub
 
     Private Function BeantworteDateidialog(Fenster As Form) As Boolean
-        Dim Steuerelemente = AlleSteuerelemente(Fenster).ToList()
-        Dim Namensfeld = Steuerelemente.OfType(Of ComboBox).FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown AndAlso c.GetType() Is GetType(ComboBox))
-        Dim Baum = Steuerelemente.OfType(Of TreeView).FirstOrDefault()
-        If Namensfeld Is Nothing AndAlso Baum Is Nothing Then Return False
-        If Dateinamen.Count = 0 Then Throw New InvalidOperationException("Dateidialog ohne Antwort: " & Fenster.Text)
+        Dim Feld = Fenster.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Dim Dialog = TryCast(Feld?.GetValue(Fenster), CommonDialog)
+        If Dialog Is Nothing Then Return False
+        If Dateinamen.Count = 0 Then Throw New InvalidOperationException("Dialog ohne Antwort: " & Fenster.Text)
         Dim Antwort = Dateinamen.Dequeue()
-        If Namensfeld IsNot Nothing Then
-            Namensfeld.Text = Antwort
+        Dim Ordnerwahl = TryCast(Dialog, FolderBrowserDialog)
+        If Ordnerwahl IsNot Nothing Then
+            Ordnerwahl.SelectedPath = Antwort
+            Fenster.DialogResult = DialogResult.OK
         Else
-            Baum.GetType().GetProperty("SelectedPath", BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).SetValue(Baum, Antwort)
+            AlleSteuerelemente(Fenster).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown AndAlso c.GetType() Is GetType(ComboBox)).Text = Antwort
+            Fenster.AcceptButton.PerformClick()
         End If
-        Fenster.AcceptButton.PerformClick()
         Return True
     End Function
 

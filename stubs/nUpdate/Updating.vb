@@ -10,10 +10,11 @@ Namespace Updating
         Public ReadOnly Property UpdateListUri As Uri
         Public ReadOnly Property CurrentVersion As Version
 
-        ''' <summary>Nothing as CurrentVersion takes the version of the running program.</summary>
+        ''' <summary>Nothing as CurrentVersion takes the version of the program that calls.</summary>
+        <Runtime.CompilerServices.MethodImpl(Runtime.CompilerServices.MethodImplOptions.NoInlining)>
         Public Sub New(UpdateListUri As Uri, PublicKey As String, LanguageCulture As CultureInfo, CurrentVersion As Version)
             Me.UpdateListUri = UpdateListUri
-            Me.CurrentVersion = If(CurrentVersion, Reflection.Assembly.GetEntryAssembly().GetName().Version)
+            Me.CurrentVersion = If(CurrentVersion, Reflection.Assembly.GetCallingAssembly().GetName().Version)
         End Sub
 
         ''' <summary>The newest version in the list when it is newer than the running one, else Nothing.</summary>
