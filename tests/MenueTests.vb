@@ -15,6 +15,9 @@ Public Class MenueTests
             Seite.CBTonNichtGefunden.SelectedItem = "Sound14"
             Assert.Equal({"False", "Sound14"}, {MySettings.Default.PlaySoundEANGefunden.ToString, MySettings.Default.SoundEANNichtGefunden})
             Seite.BTNSoundNichtGefundenSpielen.PerformClick()
+            MySettings.Default.Save()
+            MySettings.Default.Reload()
+            Assert.Equal({Testhilfe.StubsOrdner, "Sound1", "Sound14"}, {MySettings.Default.xmlPfad, MySettings.Default.SoundEANGefunden, MySettings.Default.SoundEANNichtGefunden})
         End Using
     End Sub
 

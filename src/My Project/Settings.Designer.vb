@@ -38,6 +38,17 @@ Namespace My
             End Get
         End Property
 
+        ''' <summary>
+        ''' Mono schreibt Werte, die nie gesetzt wurden (die Standardwerte), leer in user.config, so dass sie beim
+        ''' nächsten Start leer wären; darum wird jeder Wert vor dem Speichern gesetzt.
+        ''' </summary>
+        Public Overrides Sub Save()
+            For Each Wert As Global.System.Configuration.SettingsPropertyValue In PropertyValues
+                Wert.PropertyValue = Wert.PropertyValue
+            Next
+            MyBase.Save()
+        End Sub
+
         <Global.System.Configuration.UserScopedSettingAttribute(),
          Global.System.Configuration.DefaultSettingValueAttribute("False")>
         Public Property Updated() As Boolean
