@@ -55,5 +55,16 @@ Public Module ModGlobalerCode
     Public Function GetDGVColumnWidthsAsSaveableString(DGV As DataGridView) As String
         Return String.Join(";", DGV.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.Width))
     End Function
+
+    ''' <summary>
+    ''' Übergibt Speichern die Spaltenbreiten bei jeder Änderung zwischen einem Klick auf das Grid und
+    ''' dessen Fokusverlust, so dass Breitenänderungen durch das Layout die Einstellung nicht ändern.
+    ''' </summary>
+    Public Sub KeepDGVColumnWidths(DGV As DataGridView, Speichern As Action(Of String))
+        Dim SaveDGVColumnWidths As Boolean
+        AddHandler DGV.Click, Sub() SaveDGVColumnWidths = True
+        AddHandler DGV.LostFocus, Sub() SaveDGVColumnWidths = False
+        AddHandler DGV.ColumnWidthChanged, Sub() If SaveDGVColumnWidths Then Speichern(GetDGVColumnWidthsAsSaveableString(DGV))
+    End Sub
 #End Region
 End Module
