@@ -50,6 +50,7 @@ Partial Class UCSonderpreise
         '
         Me.DGVSonderpreis.AllowUserToAddRows = False
         Me.DGVSonderpreis.AllowUserToDeleteRows = False
+        Me.DGVSonderpreis.BackgroundColor = System.Drawing.SystemColors.ControlLight
         Me.DGVSonderpreis.AutoGenerateColumns = False
         Me.DGVSonderpreis.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DGVSonderpreis.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Kunde, Me.ArtNr, Me.Name1, Me.Sonderpreis})
