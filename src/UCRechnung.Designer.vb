@@ -240,13 +240,20 @@ Partial Class UCRechnung
         Me.DGVRechnung.BackgroundColor = System.Drawing.SystemColors.ControlLight
         Me.DGVRechnung.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DGVRechnung.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Menge, Me.ArtNr, Me.Bezeichnung, Me.Einzelpreis, Me.Gesamt, Me.Steuer})
+        DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        DataGridViewCellStyle1.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle1.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DataGridViewCellStyle1.ForeColor = System.Drawing.SystemColors.ControlText
+        DataGridViewCellStyle1.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle1.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+        DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.DGVRechnung.DefaultCellStyle = DataGridViewCellStyle1
         Me.DGVRechnung.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DGVRechnung.MultiSelect = False
         Me.DGVRechnung.Name = "DGVRechnung"
         Me.DGVRechnung.ReadOnly = True
         Me.DGVRechnung.RowHeadersVisible = False
+        Me.DGVRechnung.RowTemplate.Height = 30
         Me.DGVRechnung.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DGVRechnung.TabIndex = 1
         '
@@ -366,6 +373,7 @@ Partial Class UCRechnung
         Me.PPCVorschau.Document = Me.PDRechnung
         Me.PPCVorschau.Name = "PPCVorschau"
         Me.PPCVorschau.TabIndex = 0
+        Me.PPCVorschau.Zoom = 1.0R
         '
         'FlowLayoutPanel2
         '

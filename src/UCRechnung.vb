@@ -55,7 +55,8 @@ Public Class UCRechnung
     End Sub
 
     ''' <summary>
-    ''' Sucht TBArtNr als Artikelnummer, sonst als EAN, und fügt den Artikel mit TBMenge hinzu.
+    ''' Sucht TBArtNr als Artikelnummer, sonst als EAN, und fügt den Artikel mit TBMenge hinzu; nicht
+    ''' gefunden bleibt der Text markiert, damit der nächste Scan ihn ersetzt.
     ''' </summary>
     Private Sub AddArticle()
         Dim dtsGlobal As DtsMat = BSMain.DataSource
@@ -64,12 +65,12 @@ Public Class UCRechnung
 
         If drArtikel Is Nothing Then
             ShowAutoClosingMessageBox("Der Artikel wurde nicht gefunden.", 1, 18)
-            Exit Sub
+            TBArtNr.SelectAll()
+        Else
+            With drArtikel
+                AddPosition(New RechnungsPosition(TBMenge.Text, .EAN, .ArtNr, .Name1, .Verkaufspreis, .Steuer))
+            End With
         End If
-
-        With drArtikel
-            AddPosition(New RechnungsPosition(TBMenge.Text, .EAN, .ArtNr, .Name1, .Verkaufspreis, .Steuer))
-        End With
         TBArtNr.Focus()
     End Sub
 
@@ -105,6 +106,8 @@ Public Class UCRechnung
                 TCRechnung.SelectedTab = TPVorschau
             Case sender Is BTNDrucken
                 PDRechnung.PrinterSettings.PrinterName = CBDrucker.Text
+                ' Die Vorschau lässt ihren PreviewPrintController am Dokument stehen.
+                PDRechnung.PrintController = New StandardPrintController
                 PDRechnung.Print()
             Case sender Is BTNZurueck
                 TCRechnung.SelectedTab = TPEingabe
@@ -180,20 +183,24 @@ Public Class UCRechnung
     End Function
 
     Private Sub PDRechnung_PrintPage(sender As Object, e As PrintPageEventArgs) Handles PDRechnung.PrintPage
-        ' Linker bzw. rechter Rand der fünf Spalten als Anteil der Seitenbreite; Zahlen stehen rechtsbündig.
+        ' Linker bzw. rechter Rand der fünf Spalten als Anteil der Breite; Zahlen stehen rechtsbündig.
         Dim Spalten() As (X As Single, Rechts As Boolean) = {(0.08, True), (0.11, False), (0.3, False), (0.82, True), (1, True)}
-        Dim Rand As Rectangle = e.MarginBounds
 
-        Using Schrift As New Font("Arial", 10), Titel As New Font("Arial", 16, FontStyle.Bold),
+        ' Mono setzt Text auf der Druckerseite nur in Punkt an die richtige Stelle; die Ränder sind in 1/100 Zoll.
+        e.Graphics.PageUnit = GraphicsUnit.Point
+        Dim Links As Single = e.MarginBounds.Left * 0.72F
+        Dim Breite As Single = e.MarginBounds.Width * 0.72F
+        Dim Y As Single = e.MarginBounds.Top * 0.72F
+
+        Using Schrift As New Font("Microsoft Sans Serif", 10), Titel As New Font("Microsoft Sans Serif", 16, FontStyle.Bold),
               Rechtsbuendig As New StringFormat With {.Alignment = StringAlignment.Far}
-            Dim Y As Single = Rand.Top
-            e.Graphics.DrawString("Rechnung", Titel, Brushes.Black, Rand.Left, Y)
-            e.Graphics.DrawString(Date.Today.ToShortDateString, Schrift, Brushes.Black, Rand.Right, Y, Rechtsbuendig)
+            e.Graphics.DrawString("Rechnung", Titel, Brushes.Black, Links, Y)
+            e.Graphics.DrawString(Date.Today.ToShortDateString, Schrift, Brushes.Black, Links + Breite, Y, Rechtsbuendig)
             Y += Titel.GetHeight(e.Graphics) * 2
 
             For Each Zeile In GetPageLines()
                 For Spalte As Integer = 0 To Spalten.Length - 1
-                    Dim X As Single = Rand.Left + Spalten(Spalte).X * Rand.Width
+                    Dim X As Single = Links + Spalten(Spalte).X * Breite
                     If Spalten(Spalte).Rechts Then
                         e.Graphics.DrawString(Zeile(Spalte), Schrift, Brushes.Black, X, Y, Rechtsbuendig)
                     Else
