@@ -26,6 +26,14 @@ Public Class RechnungTests
         Return Hilfe.Haupt.UcRechnung
     End Function
 
+    ''' <summary>Apfelsaft 1,49 zu 7 % und Kugelschreiber 3,99 zu 19 %.</summary>
+    Private Shared Function OeffneRechnungMitZweiSaetzen(Hilfe As Testhilfe) As UCRechnung
+        Dim Rechnung = OeffneRechnung(Hilfe)
+        Scanne(Rechnung, "", "1001")
+        Scanne(Rechnung, "", "2001")
+        Return Rechnung
+    End Function
+
     <Fact>
     Public Sub PositionenZwischensummeEntfernenUndNeu()
         Using Hilfe As New Testhilfe
@@ -69,9 +77,7 @@ Public Class RechnungTests
     <Fact>
     Public Sub GeaenderteSteuersaetzeGeltenFuerDiePositionen()
         Using Hilfe As New Testhilfe
-            Dim Rechnung = OeffneRechnung(Hilfe)
-            Scanne(Rechnung, "", "1001")
-            Scanne(Rechnung, "", "2001")
+            Dim Rechnung = OeffneRechnungMitZweiSaetzen(Hilfe)
             Dim Einstellung = Hilfe.Haupt.DtsMat.Einstellung.First()
             Einstellung.VolleSteuer = 20
             Einstellung.ErmaessigteSteuer = 5
@@ -87,9 +93,7 @@ Public Class RechnungTests
     <Fact>
     Public Sub SeiteZeigtSummenJeSteuersatz()
         Using Hilfe As New Testhilfe
-            Dim Rechnung = OeffneRechnung(Hilfe)
-            Scanne(Rechnung, "", "1001")
-            Scanne(Rechnung, "", "2001")
+            Dim Rechnung = OeffneRechnungMitZweiSaetzen(Hilfe)
             Dim Vorschau As New PreviewPrintController
             Rechnung.PDRechnung.PrintController = Vorschau
             Rechnung.PDRechnung.Print()
