@@ -182,7 +182,7 @@ Public Class UCEANSuche
         BSArtikel.Filter = "Name1 Like '%" & strSearchText & "%' OR ArtNr like '%" & strSearchText & "%'"
     End Sub
 
-    Private Shared Function EscapeLikeValue(value As String) As String
+    Friend Shared Function EscapeLikeValue(value As String) As String
         Dim sb As New System.Text.StringBuilder()
 
         For Each c As Char In value
