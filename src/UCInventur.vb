@@ -5,7 +5,6 @@ Public Class UCInventur
     Public Property _FileName As String
 
     Private _EANCode As String = ""
-    Private _SaveDGVColumnWidths As Boolean
 #End Region
 
 #Region "Binding"
@@ -17,6 +16,7 @@ Public Class UCInventur
     Public Sub New()
         InitializeComponent()
         BSArtikel.DataMember = ""
+        KeepDGVColumnWidths(DGVArtikel, Sub(Breiten) My.Settings.DGVInventurSpaltenBreite = Breiten)
     End Sub
 
     Private Sub BSMain_DataSourceChanged(sender As Object, e As EventArgs) Handles BSMain.DataSourceChanged
@@ -87,22 +87,6 @@ Public Class UCInventur
 #End Region
 
 #Region "Artikelsuche"
-    Private Sub DGVArtikel_LostFocus(sender As Object, e As EventArgs) Handles DGVArtikel.LostFocus
-        _SaveDGVColumnWidths = False
-    End Sub
-
-    ''' <summary>
-    ''' Wie in UCEANSuche: Breiten werden nur zwischen einem Klick ins Grid und dem Verlust des Fokus
-    ''' gespeichert.
-    ''' </summary>
-    Private Sub DGVArtikel_ColumnWidthChanged(sender As Object, e As DataGridViewColumnEventArgs) Handles DGVArtikel.ColumnWidthChanged
-        If _SaveDGVColumnWidths Then My.Settings.DGVInventurSpaltenBreite = GetDGVColumnWidthsAsSaveableString(DGVArtikel)
-    End Sub
-
-    Private Sub DGVArtikel_Click(sender As Object, e As EventArgs) Handles DGVArtikel.Click
-        _SaveDGVColumnWidths = True
-    End Sub
-
     Private Sub DGVArtikel_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGVArtikel.CellClick
         LoadItemData(BSArtikel.At(Of DtsMat.InventurRow)())
     End Sub
