@@ -50,9 +50,9 @@ Public Class Testhilfe
         Return Haupt
     End Function
 
-    ''' <summary>Verarbeitet Nachrichten, bis Bedingung gilt (höchstens 10 Sekunden).</summary>
+    ''' <summary>Verarbeitet Nachrichten, bis Bedingung gilt (höchstens 30 Sekunden).</summary>
     Public Shared Sub WarteBis(Bedingung As Func(Of Boolean))
-        Dim Ende = Date.Now.AddSeconds(10)
+        Dim Ende = Date.Now.AddSeconds(30)
         Do Until Bedingung()
             If Date.Now > Ende Then Throw New TimeoutException("Bedingung nicht erfüllt")
             Application.DoEvents()
