@@ -4,6 +4,7 @@ Public Class StartTests
         Using Hilfe As New Testhilfe
             Dim Haupt = Hilfe.Starte()
             Assert.Same(Haupt.TPEANSuche, Haupt.TCMain.SelectedTab)
+            Assert.Same(Haupt.UceanSuche, Haupt.ActiveControl)
             Assert.Equal(6, Haupt.DtsMat.Artikel.Rows.Count)
             Assert.Equal(6, Haupt.UceanSuche.BSArtikel.Count)
             Assert.Empty(Hilfe.Meldungen)
