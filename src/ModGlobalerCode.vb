@@ -35,6 +35,18 @@ Public Module ModGlobalerCode
     End Sub
 #End Region
 
+#Region "Bindung"
+    ''' <summary>
+    ''' Mono löst den DataMember einer BindingSource auf BSMain nur richtig auf, wenn BSMain schon das
+    ''' DataSet hält (vorher liest er ihn schon als leer); bis frmHaupt es setzt, bleibt er leer und wird
+    ''' dann auf Tabelle gesetzt.
+    ''' </summary>
+    Public Sub BindToLoadedDataSet(BSMain As BindingSource, BS As BindingSource, Tabelle As String)
+        BS.DataMember = ""
+        AddHandler BSMain.DataSourceChanged, Sub() BS.DataMember = Tabelle
+    End Sub
+#End Region
+
 #Region "DataGridView Spaltenbreiten"
     ''' <summary>
     ''' Setzt die Spaltenbreiten aus einer mit GetDGVColumnWidthsAsSaveableString gespeicherten Zeichenkette.

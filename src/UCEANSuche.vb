@@ -25,17 +25,9 @@ Public Class UCEANSuche
         Return blnRET
     End Function
 
-    ''' <summary>
-    ''' Mono löst den DataMember von BSArtikel nur richtig auf, wenn BSMain schon das DataSet hält; bis
-    ''' frmHaupt es setzt, bleibt er leer.
-    ''' </summary>
     Public Sub New()
         InitializeComponent()
-        BSArtikel.DataMember = ""
-    End Sub
-
-    Private Sub BSMain_DataSourceChanged(sender As Object, e As EventArgs) Handles BSMain.DataSourceChanged
-        BSArtikel.DataMember = "Artikel"
+        BindToLoadedDataSet(BSMain, BSArtikel, "Artikel")
     End Sub
 
     Private Sub DGVArtikel_LostFocus(sender As Object, e As EventArgs) Handles DGVArtikel.LostFocus

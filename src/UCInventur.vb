@@ -8,19 +8,10 @@ Public Class UCInventur
 #End Region
 
 #Region "Binding"
-    ''' <summary>
-    ''' Mono löst den DataMember von BSArtikel nur richtig auf, wenn BSMain schon das DataSet hält; bis
-    ''' frmHaupt es beim Start der Inventur setzt, bleibt er leer. Ein zweiter Start setzt dasselbe
-    ''' DataSet, die Bindung bleibt dann bestehen.
-    ''' </summary>
     Public Sub New()
         InitializeComponent()
-        BSArtikel.DataMember = ""
+        BindToLoadedDataSet(BSMain, BSArtikel, "Inventur")
         KeepDGVColumnWidths(DGVArtikel, Sub(Breiten) My.Settings.DGVInventurSpaltenBreite = Breiten)
-    End Sub
-
-    Private Sub BSMain_DataSourceChanged(sender As Object, e As EventArgs) Handles BSMain.DataSourceChanged
-        BSArtikel.DataMember = "Inventur"
     End Sub
 
     Private ReadOnly Property dtsGlobal As DtsMat

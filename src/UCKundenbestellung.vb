@@ -9,20 +9,11 @@ Public Class UCKundenbestellung
 #End Region
 
 #Region "Sub Mains"
-    ''' <summary>
-    ''' Mono löst die DataMember von BSKundenbestellung und BSLieferant nur richtig auf, wenn BSMain
-    ''' schon das DataSet hält; bis frmHaupt es setzt, bleiben sie leer.
-    ''' </summary>
     Public Sub New()
         InitializeComponent()
-        BSKundenbestellung.DataMember = ""
-        BSLieferant.DataMember = ""
+        BindToLoadedDataSet(BSMain, BSKundenbestellung, "Artikel")
+        BindToLoadedDataSet(BSMain, BSLieferant, "Lieferant")
         KeepDGVColumnWidths(DGVKundenbestellung, Sub(Breiten) My.Settings.DGVKundenbestellungenBreite = Breiten)
-    End Sub
-
-    Private Sub BSMain_DataSourceChanged(sender As Object, e As EventArgs) Handles BSMain.DataSourceChanged
-        BSKundenbestellung.DataMember = "Artikel"
-        BSLieferant.DataMember = "Lieferant"
     End Sub
 #End Region
 
