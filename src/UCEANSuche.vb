@@ -2,7 +2,6 @@ Option Explicit On
 
 Public Class UCEANSuche
     Private _EANCode As String
-    Private _SaveDGVColumnWidths As Boolean
 
     ''' <summary>
     ''' Digits and Enter are consumed here and never reach the focused control, so top-row digits
@@ -28,22 +27,7 @@ Public Class UCEANSuche
     Public Sub New()
         InitializeComponent()
         BindToLoadedDataSet(BSMain, BSArtikel, "Artikel")
-    End Sub
-
-    Private Sub DGVArtikel_LostFocus(sender As Object, e As EventArgs) Handles DGVArtikel.LostFocus
-        _SaveDGVColumnWidths = False
-    End Sub
-
-    ''' <summary>
-    ''' Widths are saved only between a click on the grid and its losing focus, so layout-driven
-    ''' resizes leave the stored setting alone.
-    ''' </summary>
-    Private Sub DGVArtikel_ColumnWidthChanged(sender As Object, e As DataGridViewColumnEventArgs) Handles DGVArtikel.ColumnWidthChanged
-        If _SaveDGVColumnWidths Then My.Settings.DGVArtikelSpaltenBreite = GetDGVColumnWidthsAsSaveableString(DGVArtikel)
-    End Sub
-
-    Private Sub DGVArtikel_Click(sender As Object, e As EventArgs) Handles DGVArtikel.Click
-        _SaveDGVColumnWidths = True
+        KeepDGVColumnWidths(DGVArtikel, Sub(Breiten) My.Settings.DGVArtikelSpaltenBreite = Breiten)
     End Sub
 
     Private Sub AddKeyValueToEAN(keydata As Keys)
@@ -166,15 +150,22 @@ Public Class UCEANSuche
     End Sub
 
     Private Sub SearchItems()
-        Dim strSearchText As String
-
-        strSearchText = EscapeLikeValue(TBArtikelSuche.Text)
-
-        ' An empty search gives '%%', which matches every row with a non-null Name1 or ArtNr.
-        BSArtikel.Filter = "Name1 Like '%" & strSearchText & "%' OR ArtNr like '%" & strSearchText & "%'"
+        BSArtikel.Filter = GetItemSearchFilter(TBArtikelSuche.Text)
     End Sub
 
-    Friend Shared Function EscapeLikeValue(value As String) As String
+    ''' <summary>
+    ''' The filter of the article search by Name1 or ArtNr; UCInventur's search uses it too.
+    ''' </summary>
+    Friend Shared Function GetItemSearchFilter(SearchText As String) As String
+        Dim strSearchText As String
+
+        strSearchText = EscapeLikeValue(SearchText)
+
+        ' An empty search gives '%%', which matches every row with a non-null Name1 or ArtNr.
+        Return "Name1 Like '%" & strSearchText & "%' OR ArtNr like '%" & strSearchText & "%'"
+    End Function
+
+    Private Shared Function EscapeLikeValue(value As String) As String
         Dim sb As New System.Text.StringBuilder()
 
         For Each c As Char In value

@@ -88,9 +88,7 @@ Public Class UCInventur
     End Sub
 
     Private Sub TBArtikelSuche_TextChanged(sender As Object, e As EventArgs) Handles TBArtikelSuche.TextChanged
-        Dim strSearchText As String = UCEANSuche.EscapeLikeValue(TBArtikelSuche.Text)
-
-        BSArtikel.Filter = "Name1 Like '%" & strSearchText & "%' OR ArtNr like '%" & strSearchText & "%'"
+        BSArtikel.Filter = UCEANSuche.GetItemSearchFilter(TBArtikelSuche.Text)
     End Sub
 
     Private Sub ClearItemSearch()
