@@ -385,10 +385,12 @@ Public Class frmHaupt
 
     Private Async Sub ReloadDts()
         Dim CurrentTab As TabPage = TCMain.SelectedTab
+        Dim CurrentControl As Control = ActiveControl
         TCMain.SelectedTab = TPLadebildschirm
         DtsMat.Clear()
         Await Task.Run(Sub() LoadDts())
         TCMain.SelectedTab = CurrentTab
+        ActiveControl = CurrentControl
     End Sub
 
     Private Sub SearchForUpdates()

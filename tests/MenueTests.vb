@@ -30,6 +30,10 @@ Public Class MenueTests
             Hilfe.Klicke(Haupt.MSNeuLaden)
             Testhilfe.WarteBis(Function() Haupt.TCMain.SelectedTab Is Haupt.TPEinstellungen)
             Assert.Equal(6, Haupt.DtsMat.Artikel.Rows.Count)
+            Hilfe.Klicke(Haupt.MSEANSuche)
+            Hilfe.Klicke(Haupt.MSNeuLaden)
+            Testhilfe.WarteBis(Function() Haupt.TCMain.SelectedTab Is Haupt.TPEANSuche)
+            Assert.Same(Haupt.UceanSuche, Haupt.ActiveControl)
         End Using
     End Sub
 
