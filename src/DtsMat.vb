@@ -36,10 +36,6 @@ Partial Public Class DtsMat
         Protected Overrides Function NewRowFromBuilder(builder As DataRowBuilder) As DataRow
             Return DirectCast(Activator.CreateInstance(GetType(TRow), builder), DataRow)
         End Function
-
-        Protected Function NeueZeile() As TRow
-            Return DirectCast(NewRow(), TRow)
-        End Function
     End Class
 
     Public Class ArtikelDataTable
@@ -48,9 +44,6 @@ Partial Public Class DtsMat
             MyBase.New("Artikel", ("ArtNr", ""), ("EAN", ""), ("Name1", ""), ("Zusatz", ""), ("EXPLieferant", ""),
                        ("Einkaufspreis", 0D), ("Verkaufspreis", 0D), ("Steuer", 0), ("LieferantID", 0), ("auslauf", False))
         End Sub
-        Public Function NewArtikelRow() As ArtikelRow
-            Return NeueZeile()
-        End Function
     End Class
 
     Public Class InventurDataTable
@@ -60,7 +53,7 @@ Partial Public Class DtsMat
                        ("Einkaufspreis", 0D), ("Verkaufspreis", 0D), ("Steuer", 0), ("LieferantID", 0), ("Menge", 0))
         End Sub
         Public Function NewInventurRow() As InventurRow
-            Return NeueZeile()
+            Return DirectCast(NewRow(), InventurRow)
         End Function
     End Class
 
@@ -210,14 +203,6 @@ Partial Public Class DtsMat
                 Me("ID") = value
             End Set
         End Property
-        Public Property Name As String
-            Get
-                Return CStr(Me("Name"))
-            End Get
-            Set(value As String)
-                Me("Name") = value
-            End Set
-        End Property
     End Class
 
     Public Class EinstellungRow
@@ -248,38 +233,6 @@ Partial Public Class DtsMat
         Public Sub New(builder As DataRowBuilder)
             MyBase.New(builder)
         End Sub
-        Public Property Kunde As String
-            Get
-                Return CStr(Me("Kunde"))
-            End Get
-            Set(value As String)
-                Me("Kunde") = value
-            End Set
-        End Property
-        Public Property ArtNr As String
-            Get
-                Return CStr(Me("ArtNr"))
-            End Get
-            Set(value As String)
-                Me("ArtNr") = value
-            End Set
-        End Property
-        Public Property Name1 As String
-            Get
-                Return CStr(Me("Name1"))
-            End Get
-            Set(value As String)
-                Me("Name1") = value
-            End Set
-        End Property
-        Public Property Sonderpreis As Decimal
-            Get
-                Return CDec(Me("Sonderpreis"))
-            End Get
-            Set(value As Decimal)
-                Me("Sonderpreis") = value
-            End Set
-        End Property
     End Class
 #End Region
 End Class
