@@ -279,7 +279,12 @@ Public Class InventurImportExport
     Public Async Sub StartExport()
         RaiseEvent StartEvent("Export läuft")
         GetItemsWithAmount()
-        Await Task.Run(Sub() ExportCountedItemsToExcel())
+        Try
+            Await Task.Run(Sub() ExportCountedItemsToExcel())
+        Catch ex As Exception
+            RaiseEvent FinishEvent($"Export fehlgeschlagen: {ex.Message}")
+            Return
+        End Try
         RaiseEvent FinishEvent("Export beendet")
     End Sub
     ''' <summary>

@@ -10,12 +10,13 @@ Public Class frmHaupt
 
 #Region "Methods_LoadAndSaveDataTables"
     ''' <summary>
-    ''' laden der DatenTabelle
+    ''' laden der DatenTabelle, in Ziel oder sonst in DtsMat
     ''' </summary>
-    Private Sub LoadDts()
+    Private Sub LoadDts(Optional Ziel As DtsMat = Nothing)
+        If Ziel Is Nothing Then Ziel = DtsMat
         If IO.File.Exists(_xmlFile) Then
             Using Stream As Security.Cryptography.CryptoStream = GetDecryptionStream(_xmlFile)
-                DtsMat.ReadXml(Stream)
+                Ziel.ReadXml(Stream)
             End Using
         End If
     End Sub
@@ -43,7 +44,7 @@ Public Class frmHaupt
                     Return True
                 End Using
             Catch ex As Exception
-                ShowAutoClosingMessageBox("Passwort von Inventurdatei stimmt nicht mit Valbetia überein", 1, 18)
+                ShowAutoClosingMessageBox(If(TypeOf ex Is IO.IOException OrElse TypeOf ex Is UnauthorizedAccessException, ex.Message, "Passwort von Inventurdatei stimmt nicht mit Valbetia überein"), 1, 18)
                 _InventoryFile = ""
                 Return False
             End Try
@@ -388,7 +389,14 @@ Public Class frmHaupt
         Dim CurrentControl As Control = ActiveControl
         TCMain.SelectedTab = TPLadebildschirm
         DtsMat.Clear()
-        Await Task.Run(Sub() LoadDts())
+        ' Gelesen wird in einem anderen Thread in ein eigenes DtsMat; die gebundenen Tabellen füllt Merge hier im UI-Thread.
+        Dim Geladen As New DtsMat
+        Try
+            Await Task.Run(Sub() LoadDts(Geladen))
+            DtsMat.Merge(Geladen)
+        Catch ex As Exception
+            ShowAutoClosingMessageBox(If(TypeOf ex Is IO.IOException OrElse TypeOf ex Is UnauthorizedAccessException, ex.Message, "Das Passwort wurde geändert, bitte Neustarten"), 1, 18)
+        End Try
         TCMain.SelectedTab = CurrentTab
         ActiveControl = CurrentControl
     End Sub

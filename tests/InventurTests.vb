@@ -38,6 +38,11 @@ Public Class InventurTests
             Assert.Equal({"999", "nicht gefunden"}, {Haupt.UcInventur.LBLEAN.Text, Haupt.UcInventur.LBLName1.Text})
 
             Dim Export = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory), "Inventur Export.xlsx")
+            ' Lässt sich die Datei nicht schreiben (hier steht ihr ein Ordner im Weg), meldet der Export das, und MaT läuft weiter.
+            Directory.CreateDirectory(Export)
+            Haupt.UcInventur.BTNExport.PerformClick()
+            Testhilfe.WarteBis(Function() Haupt.UcInventur.TSSLStatus.Text.StartsWith("Export fehlgeschlagen"))
+            Directory.Delete(Export)
             Haupt.UcInventur.BTNExport.PerformClick()
             Testhilfe.WarteBis(Function() Haupt.UcInventur.TSSLStatus.Text = "Export beendet")
             Dim Import = Path.Combine(Hilfe.Ordner, "Import.xlsx")

@@ -31,9 +31,18 @@ Public Class MenueTests
             Testhilfe.WarteBis(Function() Haupt.TCMain.SelectedTab Is Haupt.TPEinstellungen)
             Assert.Equal(6, Haupt.DtsMat.Artikel.Rows.Count)
             Hilfe.Klicke(Haupt.MSEANSuche)
+            Dim AusAnderemThread As Boolean
+            AddHandler Haupt.UceanSuche.BSArtikel.ListChanged, Sub() AusAnderemThread = AusAnderemThread OrElse Haupt.InvokeRequired
             Hilfe.Klicke(Haupt.MSNeuLaden)
             Testhilfe.WarteBis(Function() Haupt.TCMain.SelectedTab Is Haupt.TPEANSuche)
             Assert.Same(Haupt.UceanSuche, Haupt.ActiveControl)
+            Assert.False(AusAnderemThread)
+
+            ' Der Datenexport hat die Datei inzwischen mit einem anderen Passwort geschrieben.
+            Testhilfe.SchreibeDatendatei(Path.Combine(Hilfe.Ordner, "MaT.xml"), "anders")
+            Hilfe.Klicke(Haupt.MSNeuLaden)
+            Testhilfe.WarteBis(Function() Haupt.TCMain.SelectedTab Is Haupt.TPEANSuche)
+            Assert.Equal({"Das Passwort wurde geändert, bitte Neustarten"}, Hilfe.Meldungen)
         End Using
     End Sub
 
