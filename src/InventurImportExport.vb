@@ -292,14 +292,18 @@ Public Class InventurImportExport
     ''' Await sits inside the Using so the package stays open while the worksheet is read.
     ''' </summary>
     Public Async Sub Startimport()
-        Using Package As New ExcelPackage(New IO.FileInfo(_ImportFilePath))
+        Try
+            Using Package As New ExcelPackage(New IO.FileInfo(_ImportFilePath))
 
-            Dim worksheet = Package.Workbook.Worksheets(1)
-            RaiseEvent StartEvent("Import läuft")
-            Await Task.Run(Sub() ImportDataFromFile(worksheet))
+                Dim worksheet = Package.Workbook.Worksheets(1)
+                RaiseEvent StartEvent("Import läuft")
+                Await Task.Run(Sub() ImportDataFromFile(worksheet))
 
-            RaiseEvent FinishEvent($"{_ImportedItems} Artikel importiert")
-        End Using
+                RaiseEvent FinishEvent($"{_ImportedItems} Artikel importiert")
+            End Using
+        Catch ex As Exception
+            RaiseEvent FinishEvent($"Import fehlgeschlagen: {ex.Message}")
+        End Try
     End Sub
 
 End Class

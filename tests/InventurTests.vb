@@ -64,6 +64,13 @@ Public Class InventurTests
             Testhilfe.WarteBis(Function() Haupt.UcInventur.TSSLStatus.Text.EndsWith("importiert"))
             Assert.Equal({6, 2}, {Menge(Haupt, "1001"), Menge(Haupt, "2002")})
             Assert.Equal(6, Haupt.UcInventur.BSArtikel.Count)
+
+            ' Keine Excel-Datei: der Import meldet den Fehler, und die Liste zeigt wieder jede Änderung.
+            File.WriteAllText(Import, "kein Excel")
+            Hilfe.Dateinamen.Enqueue(Import)
+            Haupt.UcInventur.BTNImport.PerformClick()
+            Testhilfe.WarteBis(Function() Haupt.UcInventur.TSSLStatus.Text.StartsWith("Import fehlgeschlagen"))
+            Assert.True(Haupt.UcInventur.BSArtikel.RaiseListChangedEvents)
         End Using
     End Sub
 
