@@ -281,11 +281,10 @@ Public Class InventurImportExport
         GetItemsWithAmount()
         Try
             Await Task.Run(Sub() ExportCountedItemsToExcel())
+            RaiseEvent FinishEvent("Export beendet")
         Catch ex As Exception
             RaiseEvent FinishEvent($"Export fehlgeschlagen: {ex.Message}")
-            Return
         End Try
-        RaiseEvent FinishEvent("Export beendet")
     End Sub
     ''' <summary>
     ''' Callers cannot await an Async Sub, so completion is signalled only through FinishEvent. The

@@ -44,12 +44,20 @@ Public Class frmHaupt
                     Return True
                 End Using
             Catch ex As Exception
-                ShowAutoClosingMessageBox(If(TypeOf ex Is IO.IOException OrElse TypeOf ex Is UnauthorizedAccessException, ex.Message, "Passwort von Inventurdatei stimmt nicht mit Valbetia überein"), 1, 18)
+                ShowAutoClosingMessageBox(GetLoadErrorText(ex, "Passwort von Inventurdatei stimmt nicht mit Valbetia überein"), 1, 18)
                 _InventoryFile = ""
                 Return False
             End Try
         End If
         Return True
+    End Function
+
+    ''' <summary>
+    ''' Die Meldung, wenn eine Datei nicht geladen werden konnte: bei einem Datei- oder Zugriffsfehler
+    ''' dessen Text, sonst PasswordText.
+    ''' </summary>
+    Private Shared Function GetLoadErrorText(ex As Exception, PasswordText As String) As String
+        Return If(TypeOf ex Is IO.IOException OrElse TypeOf ex Is UnauthorizedAccessException, ex.Message, PasswordText)
     End Function
 
     Private Function GetDecryptionStream(File As String) As Security.Cryptography.CryptoStream
@@ -395,7 +403,7 @@ Public Class frmHaupt
             Await Task.Run(Sub() LoadDts(Geladen))
             DtsMat.Merge(Geladen)
         Catch ex As Exception
-            ShowAutoClosingMessageBox(If(TypeOf ex Is IO.IOException OrElse TypeOf ex Is UnauthorizedAccessException, ex.Message, "Das Passwort wurde geändert, bitte Neustarten"), 1, 18)
+            ShowAutoClosingMessageBox(GetLoadErrorText(ex, "Das Passwort wurde geändert, bitte Neustarten"), 1, 18)
         End Try
         TCMain.SelectedTab = CurrentTab
         ActiveControl = CurrentControl
