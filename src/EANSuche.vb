@@ -236,7 +236,7 @@ Public Class EANSuche
     ''' compared by reference, or -1 if none does. Every item must be a DataRowView, or the
     ''' DirectCast throws.
     ''' </summary>
-    Public Function FindX(bs As BindingSource, rwSearch As DataRow) As Integer
+    Public Function FindRowPosition(bs As BindingSource, rwSearch As DataRow) As Integer
 
         For i As Integer = 0 To bs.Count - 1
             Dim rv = DirectCast(bs.Item(i), DataRowView)

@@ -15,7 +15,7 @@ Public Class UCEANSuche
             AddKeyValueToEAN(keyData)
             blnRET = True
         ElseIf keyData = Keys.Enter Then
-            StartEANSEarch()
+            StartEANSearch()
             blnRET = True
         Else
             blnRET = MyBase.ProcessCmdKey(msg, keyData)
@@ -57,7 +57,7 @@ Public Class UCEANSuche
         End Select
     End Sub
 
-    Private Sub StartEANSEarch()
+    Private Sub StartEANSearch()
         Dim drArtikel As DtsMat.ArtikelRow
         Dim strEANCode As String
         Dim objEAN As EANSuche
@@ -77,7 +77,7 @@ Public Class UCEANSuche
             If .Item1 Then
                 drArtikel = .Item2
                 LoadItemData(drArtikel)
-                BSArtikel.Position = objEAN.FindX(BSArtikel, drArtikel)
+                BSArtikel.Position = objEAN.FindRowPosition(BSArtikel, drArtikel)
             Else
                 ' Must run before the buffer is reset, because it shows the scanned digits.
                 SetNotFoundMessage()

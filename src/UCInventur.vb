@@ -40,14 +40,14 @@ Public Class UCInventur
     Private Sub CountItem()
         Dim objEAN As New EANSuche(_EANCode, dtsGlobal)
 
-        ' Ohne Filter findet FindX die gezählte Zeile immer.
+        ' Ohne Filter findet FindRowPosition die gezählte Zeile immer.
         ClearItemSearch()
 
         With objEAN.ReturnInventoryItemByEAN
             If .Success Then
                 .ArtikelRow.Menge += 1
                 LoadItemData(.ArtikelRow)
-                BSArtikel.Position = objEAN.FindX(BSArtikel, .ArtikelRow)
+                BSArtikel.Position = objEAN.FindRowPosition(BSArtikel, .ArtikelRow)
                 RaiseEvent SaveInventoryData()
             Else
                 ' Muss vor dem Leeren des Codes laufen, weil es die gescannten Ziffern zeigt.

@@ -65,7 +65,7 @@ Public Class UCKundenbestellung
 
         With objEAN.ReturnItemByEAN
             If .Item1 Then
-                BSKundenbestellung.Position = objEAN.FindX(BSKundenbestellung, .Item2)
+                BSKundenbestellung.Position = objEAN.FindRowPosition(BSKundenbestellung, .Item2)
             Else
                 ShowAutoClosingMessageBox("EAN " & TBEAN.Text & " wurde nicht gefunden", 1, 18)
             End If
