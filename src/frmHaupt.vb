@@ -65,8 +65,8 @@ Public Class frmHaupt
         Dim TSCCryptoProvider As New Security.Cryptography.TripleDESCryptoServiceProvider
         TSCCryptoProvider.Key = KeyGenerator.GetBytes(TSCCryptoProvider.KeySize \ 8)
         TSCCryptoProvider.IV = KeyGenerator.GetBytes(TSCCryptoProvider.BlockSize \ 8)
-        Dim CryptoStream As New IO.FileStream(File, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None)
-        Return New Security.Cryptography.CryptoStream(CryptoStream, TSCCryptoProvider.CreateDecryptor, Security.Cryptography.CryptoStreamMode.Read)
+        Dim FileStream As New IO.FileStream(File, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None)
+        Return New Security.Cryptography.CryptoStream(FileStream, TSCCryptoProvider.CreateDecryptor, Security.Cryptography.CryptoStreamMode.Read)
     End Function
 
     Private Sub SaveInventory()
@@ -82,8 +82,8 @@ Public Class frmHaupt
         Dim TSCCryptoProvider As New Security.Cryptography.TripleDESCryptoServiceProvider
         TSCCryptoProvider.Key = KeyGenerator.GetBytes(TSCCryptoProvider.KeySize \ 8)
         TSCCryptoProvider.IV = KeyGenerator.GetBytes(TSCCryptoProvider.BlockSize \ 8)
-        Dim CryptoStream As New IO.FileStream(_InventoryFile, IO.FileMode.Create, IO.FileAccess.ReadWrite, IO.FileShare.None)
-        Return New Security.Cryptography.CryptoStream(CryptoStream, TSCCryptoProvider.CreateEncryptor, Security.Cryptography.CryptoStreamMode.Write)
+        Dim FileStream As New IO.FileStream(_InventoryFile, IO.FileMode.Create, IO.FileAccess.ReadWrite, IO.FileShare.None)
+        Return New Security.Cryptography.CryptoStream(FileStream, TSCCryptoProvider.CreateEncryptor, Security.Cryptography.CryptoStreamMode.Write)
     End Function
 #End Region
 
@@ -205,7 +205,7 @@ Public Class frmHaupt
             Case sender Is MSEANSuche
                 ShowEANSearchTab()
             Case sender Is MSRechnung
-                ShowOrderTab()
+                ShowInvoiceTab()
             Case sender Is MSEinstellungen
                 ShowSettingsTab()
             Case sender Is MSUpdate
@@ -371,7 +371,7 @@ Public Class frmHaupt
         UcInventur.BSMain.DataSource = DtsMat
     End Sub
 
-    Private Sub ShowOrderTab()
+    Private Sub ShowInvoiceTab()
         UcRechnung.SetTaxes()
         UcRechnung.GetInstalledPrinters()
         TCMain.SelectedTab = TPRechnung
@@ -414,9 +414,9 @@ Public Class frmHaupt
                                        "<RSAKeyValue><Modulus>PUBLIC_KEY_MODULUS_PLACEHOLDER</Modulus><Exponent>AQAB</Exponent></RSAKeyValue>",
                                        New Globalization.CultureInfo("de-DE"), Nothing)
 
-        Dim uiTest As New nUpdate.Updating.UpdaterUI(manager, System.Threading.SynchronizationContext.Current)
+        Dim updaterUI As New nUpdate.Updating.UpdaterUI(manager, System.Threading.SynchronizationContext.Current)
 
-        uiTest.ShowUserInterface()
+        updaterUI.ShowUserInterface()
     End Sub
 #End Region
 
