@@ -114,15 +114,15 @@ Public Class InventurImportExport
     Private Function WriteData(ByVal worksheet As ExcelWorksheet, ByVal articleamount As Integer) As Integer
         Dim rowcounter = 2
         For Each item As DtsMat.InventurRow In _ItemsWithAmount
-            worksheet.Cells(rowcounter, 1).Value = item.ArtNr
-            worksheet.Cells(rowcounter, 2).Value = item.EAN
-            worksheet.Cells(rowcounter, 3).Value = item.Name1
-            worksheet.Cells(rowcounter, 4).Value = item.Zusatz
+            worksheet.Cells(rowcounter, _ColArtNr).Value = item.ArtNr
+            worksheet.Cells(rowcounter, _ColEAN).Value = item.EAN
+            worksheet.Cells(rowcounter, _ColName).Value = item.Name1
+            worksheet.Cells(rowcounter, _ColName2).Value = item.Zusatz
             worksheet.Cells(rowcounter, 5).Value = item.Einkaufspreis
-            worksheet.Cells(rowcounter, 6).Value = item.Verkaufspreis
-            worksheet.Cells(rowcounter, 7).Value = item.Steuer
-            worksheet.Cells(rowcounter, 8).Value = item.EXPLieferant
-            worksheet.Cells(rowcounter, 9).Value = item.Menge
+            worksheet.Cells(rowcounter, _ColRetailPrice).Value = item.Verkaufspreis
+            worksheet.Cells(rowcounter, _ColTaxes).Value = item.Steuer
+            worksheet.Cells(rowcounter, _ColSupplier).Value = item.EXPLieferant
+            worksheet.Cells(rowcounter, _ColAmount).Value = item.Menge
 
             CalculateAndWriteTotals(worksheet, item, rowcounter)
 
@@ -144,12 +144,12 @@ Public Class InventurImportExport
         ' Any rate other than the full rate, including 0, counts as reduced. Net is gross / (100 +
         ' rate) * 100, so 2 × 11.90 at 19 gives 23.80 gross and 20.00 net.
         If item.Steuer = _SettingsRow.VolleSteuer Then
-            NettoItem = (item.Menge * Convert.ToDouble(item.Verkaufspreis)) / Convert.ToDouble(100 + _SettingsRow.VolleSteuer) * 100
+            NettoItem = (item.Menge * Convert.ToDouble(item.Verkaufspreis)) / (100 + _SettingsRow.VolleSteuer) * 100
             _BrutFullTax += BrutItem
             _NetFullTax += NettoItem
             ColumnCounter = 11
         Else
-            NettoItem = (item.Menge * Convert.ToDouble(item.Verkaufspreis)) / Convert.ToDouble(100 + _SettingsRow.ErmaessigteSteuer) * 100
+            NettoItem = (item.Menge * Convert.ToDouble(item.Verkaufspreis)) / (100 + _SettingsRow.ErmaessigteSteuer) * 100
             _BrutHalfTax += BrutItem
             _NetHalfTax += NettoItem
             ColumnCounter = 12

@@ -59,7 +59,6 @@ Public Class UCEANSuche
 
     Private Sub StartEANSearch()
         Dim drArtikel As DtsMat.ArtikelRow
-        Dim strEANCode As String
         Dim objEAN As EANSuche
         Dim dtsGlobal As DtsMat
 
@@ -69,9 +68,7 @@ Public Class UCEANSuche
 
         dtsGlobal = BSMain.DataSource
 
-        strEANCode = _EANCode
-
-        objEAN = New EANSuche(strEANCode, dtsGlobal, Nothing)
+        objEAN = New EANSuche(_EANCode, dtsGlobal, Nothing)
 
         With objEAN.ReturnItemByEAN
             If .Item1 Then

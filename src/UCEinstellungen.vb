@@ -25,7 +25,7 @@ Public Class UCEinstellungen
                 Dim di As New IO.DirectoryInfo(folderdialog.SelectedPath)
                 ' The bound text box shows the new path at once (Mono needs ReadValue for it);
                 ' Cancel leaves the old path unchanged.
-                My.Settings.xmlPfad = (di.FullName)
+                My.Settings.xmlPfad = di.FullName
                 TBxmlPfad.DataBindings("Text").ReadValue()
             End If
         End Using
